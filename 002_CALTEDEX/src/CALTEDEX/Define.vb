@@ -24,6 +24,7 @@ Module Define
     Public Curve_Type As Byte
     Public Curve_Caption As String
     Public Curve_CommBox As ComboBox
+    Public DisCurve As Curve
     Public ReadWriteFlag As Byte
     '----------------------------------------------------------------------------
     '控制器软件版本控制，在与设备进行通讯时，软件会在建立连接的同时，
@@ -96,6 +97,10 @@ Module Define
     Public Const RealData_PY1 As Integer = 71
     Public Const RealData_PY2 As Integer = 82
     Public Const RealData_PY3 As Integer = 165
+
+    Public Structure Curve
+        Dim Points() As PointF
+    End Structure
 
     Public Structure Cmd
         '串口命令－－在事件定时器SerialPort_Tmr中进行命令分解

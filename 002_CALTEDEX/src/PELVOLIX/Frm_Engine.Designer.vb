@@ -1,4 +1,4 @@
-Namespace PELVOLIX
+Namespace CALTEDEX
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class Frm_Engine
     Inherits System.Windows.Forms.Form
@@ -30,8 +30,8 @@ Partial Class Frm_Engine
         Me.Label11 = New System.Windows.Forms.Label
         Me.NumericUpDown2 = New System.Windows.Forms.NumericUpDown
         Me.GroupBox11 = New System.Windows.Forms.GroupBox
-        Me.MyControl3 = New PELVOLIX.MyControl
-        Me.MyControl2 = New PELVOLIX.MyControl
+        Me.MyControl3 = New CALTEDEX.MyControl
+        Me.MyControl2 = New CALTEDEX.MyControl
         Me.ComboBox3 = New System.Windows.Forms.ComboBox
         Me.CheckBox10 = New System.Windows.Forms.CheckBox
         Me.CheckBox9 = New System.Windows.Forms.CheckBox
@@ -48,8 +48,8 @@ Partial Class Frm_Engine
         Me.Label1 = New System.Windows.Forms.Label
         Me.ComboBox1 = New System.Windows.Forms.ComboBox
         Me.CheckBox3 = New System.Windows.Forms.CheckBox
-        Me.MyControl4 = New PELVOLIX.MyControl
-        Me.MyControl1 = New PELVOLIX.MyControl
+        Me.MyControl4 = New CALTEDEX.MyControl
+        Me.MyControl1 = New CALTEDEX.MyControl
         Me.Panel5 = New System.Windows.Forms.Panel
         Me.Label23 = New System.Windows.Forms.Label
         Me.NumericUpDown1 = New System.Windows.Forms.NumericUpDown
@@ -134,7 +134,7 @@ Partial Class Frm_Engine
         Me.MyControl3.CTrackValue_init = 0
         Me.MyControl3.CUnit = "kPa"
         Me.MyControl3.CUnit_init = "CUnit_init"
-        Me.MyControl3.CViewStyle = PELVOLIX.MyControl.CVType.正常显示
+        Me.MyControl3.CViewStyle = CALTEDEX.MyControl.CVType.正常显示
         Me.MyControl3.Name = "MyControl3"
         '
         'MyControl2
@@ -154,7 +154,7 @@ Partial Class Frm_Engine
         Me.MyControl2.CTrackValue_init = 0
         Me.MyControl2.CUnit = "%"
         Me.MyControl2.CUnit_init = "r/min"
-        Me.MyControl2.CViewStyle = PELVOLIX.MyControl.CVType.百分比显示
+        Me.MyControl2.CViewStyle = CALTEDEX.MyControl.CVType.百分比显示
         Me.MyControl2.Name = "MyControl2"
         '
         'ComboBox3
@@ -294,7 +294,7 @@ Partial Class Frm_Engine
         Me.MyControl4.CTrackValue_init = 0
         Me.MyControl4.CUnit = "r/min"
         Me.MyControl4.CUnit_init = "CUnit_init"
-        Me.MyControl4.CViewStyle = PELVOLIX.MyControl.CVType.正常显示
+        Me.MyControl4.CViewStyle = CALTEDEX.MyControl.CVType.正常显示
         Me.MyControl4.Name = "MyControl4"
         '
         'MyControl1
@@ -314,7 +314,7 @@ Partial Class Frm_Engine
         Me.MyControl1.CTrackValue_init = 0
         Me.MyControl1.CUnit = "r/min"
         Me.MyControl1.CUnit_init = "CUnit_init"
-        Me.MyControl1.CViewStyle = PELVOLIX.MyControl.CVType.正常显示
+        Me.MyControl1.CViewStyle = CALTEDEX.MyControl.CVType.正常显示
         Me.MyControl1.Name = "MyControl1"
         '
         'Panel5
@@ -385,10 +385,10 @@ Partial Class Frm_Engine
     Friend WithEvents ComboBox3 As System.Windows.Forms.ComboBox
     Friend WithEvents Label17 As System.Windows.Forms.Label
     Friend WithEvents Label2 As System.Windows.Forms.Label
-    Friend WithEvents MyControl1 As PELVOLIX.MyControl
-    Friend WithEvents MyControl2 As PELVOLIX.MyControl
-    Friend WithEvents MyControl3 As PELVOLIX.MyControl
-    Friend WithEvents MyControl4 As PELVOLIX.MyControl
+    Friend WithEvents MyControl1 As CALTEDEX.MyControl
+    Friend WithEvents MyControl2 As CALTEDEX.MyControl
+    Friend WithEvents MyControl3 As CALTEDEX.MyControl
+    Friend WithEvents MyControl4 As CALTEDEX.MyControl
     Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
     Friend WithEvents Panel8 As System.Windows.Forms.Panel
     Friend WithEvents CheckBox2 As System.Windows.Forms.CheckBox

@@ -1,4 +1,4 @@
-Namespace PELVOLIX
+Namespace CALTEDEX
 Public Class Frm_Engine
     Dim sucessIndex As Integer
     Dim Start_Add As Integer = 14

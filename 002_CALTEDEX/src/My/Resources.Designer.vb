@@ -1,0 +1,143 @@
+Namespace My.Resources
+
+    '项目自己的图片资源 (My Project\Resources.resx)
+    Friend Module Resources
+
+        Private resourceMan As Global.System.Resources.ResourceManager
+
+        Friend ReadOnly Property ResourceManager() As Global.System.Resources.ResourceManager
+            Get
+                If resourceMan Is Nothing Then
+                    resourceMan = New Global.System.Resources.ResourceManager("My.Resources.Resources", GetType(Resources).Assembly)
+                End If
+                Return resourceMan
+            End Get
+        End Property
+
+        Friend ReadOnly Property 开关_合() As Global.System.Drawing.Bitmap
+            Get
+                Return CType(ResourceManager.GetObject("开关_合"), Global.System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property 开关_断() As Global.System.Drawing.Bitmap
+            Get
+                Return CType(ResourceManager.GetObject("开关_断"), Global.System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property 急停_合() As Global.System.Drawing.Bitmap
+            Get
+                Return CType(ResourceManager.GetObject("急停_合"), Global.System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property 急停_断() As Global.System.Drawing.Bitmap
+            Get
+                Return CType(ResourceManager.GetObject("急停_断"), Global.System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property Red_Light() As Global.System.Drawing.Bitmap
+            Get
+                Return CType(ResourceManager.GetObject("Red_Light"), Global.System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property Red_Ulight() As Global.System.Drawing.Bitmap
+            Get
+                Return CType(ResourceManager.GetObject("Red_Ulight"), Global.System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property Green_Light() As Global.System.Drawing.Bitmap
+            Get
+                Return CType(ResourceManager.GetObject("Green_Light"), Global.System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property Green_Ulight() As Global.System.Drawing.Bitmap
+            Get
+                Return CType(ResourceManager.GetObject("Green_Ulight"), Global.System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property Yellow_Light() As Global.System.Drawing.Bitmap
+            Get
+                Return CType(ResourceManager.GetObject("Yellow_Light"), Global.System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property Yellow_Ulight() As Global.System.Drawing.Bitmap
+            Get
+                Return CType(ResourceManager.GetObject("Yellow_Ulight"), Global.System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property LED_Light_G() As Global.System.Drawing.Bitmap
+            Get
+                Return CType(ResourceManager.GetObject("LED_Light_G"), Global.System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property LED_Ulight_G() As Global.System.Drawing.Bitmap
+            Get
+                Return CType(ResourceManager.GetObject("LED_Ulight_G"), Global.System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property OverRide() As Global.System.Drawing.Bitmap
+            Get
+                Return CType(ResourceManager.GetObject("OverRide"), Global.System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property Remote() As Global.System.Drawing.Bitmap
+            Get
+                Return CType(ResourceManager.GetObject("Remote"), Global.System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property Storm() As Global.System.Drawing.Bitmap
+            Get
+                Return CType(ResourceManager.GetObject("Storm"), Global.System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property LampTest() As Global.System.Drawing.Bitmap
+            Get
+                Return CType(ResourceManager.GetObject("LampTest"), Global.System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property AlarmReset() As Global.System.Drawing.Bitmap
+            Get
+                Return CType(ResourceManager.GetObject("AlarmReset"), Global.System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property SelfCheck() As Global.System.Drawing.Bitmap
+            Get
+                Return CType(ResourceManager.GetObject("SelfCheck"), Global.System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property MUTE() As Global.System.Drawing.Bitmap
+            Get
+                Return CType(ResourceManager.GetObject("MUTE"), Global.System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property START() As Global.System.Drawing.Bitmap
+            Get
+                Return CType(ResourceManager.GetObject("START"), Global.System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property _STOP() As Global.System.Drawing.Bitmap
+            Get
+                Return CType(ResourceManager.GetObject("_STOP"), Global.System.Drawing.Bitmap)
+            End Get
+        End Property
+    End Module
+End Namespace
