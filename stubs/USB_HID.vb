@@ -37,13 +37,18 @@ Module USB_HID
 
     Private Sub ReadLink()
         Dim Chunk(255) As Byte
-        Do
-            Dim n As Integer = LinkIn.Read(Chunk, 0, Chunk.Length)
-            SyncLock RxBuf
-                For i As Integer = 0 To n - 1
-                    RxBuf.Add(Chunk(i))
-                Next
-            End SyncLock
-        Loop
+        Try
+            Do
+                Dim n As Integer = LinkIn.Read(Chunk, 0, Chunk.Length)
+                SyncLock RxBuf
+                    For i As Integer = 0 To n - 1
+                        RxBuf.Add(Chunk(i))
+                    Next
+                End SyncLock
+            Loop
+        Catch ex As System.IO.IOException
+            ' The link went away (socat ended): the next report opens it again.
+            LinkOut = Nothing
+        End Try
     End Sub
 End Module

@@ -10,14 +10,28 @@ Public Class FrmMain
         ReDim ModConfig(TALDAVEX6000_PYMAX - 1)
         ReDim RealTimeData(RealData_PY3 - 1)
         ReDim BitData(397 - RealData_PY3)
+        Captions()
+        SerialPort_Tmr.Enabled = True
+    End Sub
+
+    Private Sub Captions()
+        TreeView1.Nodes.Clear()
         If InitValue(1) = 0 Then
             ToolStripButton1.Text = "读取配置"
+            ToolStripButton2.Text = "English"
             TreeView1.Nodes.AddRange(New TreeNode() {New TreeNode("电池设置"), New TreeNode("发动机设置"), New TreeNode("传感器1"), New TreeNode("实时数据"), New TreeNode("MC面板显示")})
         Else
             ToolStripButton1.Text = "Read Config"
+            ToolStripButton2.Text = "中文"
             TreeView1.Nodes.AddRange(New TreeNode() {New TreeNode("Battery"), New TreeNode("Engine"), New TreeNode("Sensor 1"), New TreeNode("Real-time Data"), New TreeNode("MC Panel Display")})
         End If
-        SerialPort_Tmr.Enabled = True
+    End Sub
+
+    '切换语言：界面和打开的子窗体取该语言的资源，关闭时保存到 Init.ini
+    Private Sub ToolStripButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton2.Click
+        InitValue(1) = IIf(InitValue(1) = 0, "1", "0")
+        changeLanguage(IIf(InitValue(1) = 0, "zh-CN", "en"), Me)
+        Captions()
     End Sub
 
     Private Sub FrmMain_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing

@@ -32,7 +32,7 @@ Public Class MyControl
         myName.Name = "myName" : myName.SetBounds(0, 6, 130, 18)
         myNum.Name = "myNum" : myNum.Width = 70
         myUnit.Name = "myUnit" : myUnit.Width = 40
-        myShow.Name = "myShow" : myShow.Width = 95
+        myShow.Name = "myShow"
         myRange.Name = "myRange" : myRange.Width = 95
         myTrackBar1.Name = "myTrackBar1"
         myTrackBar1.AutoSize = False
@@ -50,6 +50,7 @@ Public Class MyControl
         myNum.Location = New Point(175 + NumRightMove, 3)
         myUnit.Location = New Point(myNum.Right + 3, 6)
         myShow.Location = New Point(myUnit.Right, 6)
+        myShow.Width = Math.Max(0, 345 + RangeRightMove - myShow.Left)
         myRange.Location = New Point(345 + RangeRightMove, 6)
         myTrackBar1.Location = New Point(440 + TrackBarRightMove, 3)
     End Sub

@@ -1,0 +1,80 @@
+' Test rig: a socat pty pair, the controller stand-in (stubs/Controller) on one end with the given
+' registers, Init.ini and fonts.h in the program's folder; Dispose closes the forms and cleans up.
+Friend Class Rig
+    Implements IDisposable
+
+    Public ReadOnly Dir As String = IO.Path.Combine(IO.Path.GetTempPath(), "caltedex-" & Guid.NewGuid().ToString("N"))
+    Public ReadOnly AppEnd As String = Dir & "/app"
+    Public ReadOnly DevEnd As String = Dir & "/dev"
+    Private ReadOnly Procs As New Collections.Generic.List(Of Diagnostics.Process)
+
+    ' registers: "address value" lines for the controller stand-in; Nothing leaves the line to the test
+    Public Sub New(Optional ByVal registers As String = Nothing, Optional ByVal language As Integer = 1)
+        IO.Directory.CreateDirectory(Dir)
+        Start("socat", "pty,raw,echo=0,link=" & DevEnd & " pty,raw,echo=0,link=" & AppEnd)
+        Pump(Function() IO.File.Exists(AppEnd) AndAlso IO.File.Exists(DevEnd), 5000)
+        If registers IsNot Nothing Then
+            IO.File.WriteAllText(Dir & "/regs.txt", registers)
+            Start("mono", IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Controller.exe") & " " & DevEnd & " " & Dir & "/regs.txt")
+            Threading.Thread.Sleep(1000)
+        End If
+        IO.File.Copy(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "fonts.h"), Startup("fonts.h"), True)
+        IO.File.WriteAllText(Startup("Init.ini"), "模块=CALTEDEX" & vbCrLf & "语言=" & language & vbCrLf & "端口=" & AppEnd & vbCrLf & "波特率=9600" & vbCrLf)
+    End Sub
+
+    Public Shared Function Startup(ByVal name As String) As String
+        Return IO.Path.Combine(Application.StartupPath, name)
+    End Function
+
+    Private Sub Start(ByVal file As String, ByVal args As String)
+        Dim p As New Diagnostics.ProcessStartInfo(file, args)
+        p.UseShellExecute = False
+        Procs.Add(Diagnostics.Process.Start(p))
+    End Sub
+
+    ' Stops the controller stand-in (the link goes silent).
+    Public Sub StopController()
+        Procs(1).Kill()
+        Procs(1).WaitForExit()
+    End Sub
+
+    Public Shared Function Pump(ByVal done As Func(Of Boolean), Optional ByVal ms As Integer = 15000) As Boolean
+        Dim sw = Diagnostics.Stopwatch.StartNew()
+        While Not done() AndAlso sw.ElapsedMilliseconds < ms
+            Application.DoEvents()
+            Threading.Thread.Sleep(10)
+        End While
+        Return done()
+    End Function
+
+    ' The program's main window as the program starts it.
+    Public Shared Function Main() As FrmMain
+        My.Forms.FrmMain.Show()
+        Return My.Forms.FrmMain
+    End Function
+
+    ' Sizes the buffers as FrmMain does, for the pages opened without it.
+    Public Shared Sub Buffers()
+        ReDim InitConfig(TALDAVEX6000_PYMAX - 1)
+        ReDim IndataConfig(TALDAVEX6000_PYMAX - 1)
+        ReDim ModConfig(TALDAVEX6000_PYMAX - 1)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Dim forms As New Collections.Generic.List(Of Form)
+        For Each f As Form In Application.OpenForms
+            forms.Add(f)
+        Next
+        For Each f In forms
+            f.Close()
+            f.Dispose()
+        Next
+        Application.DoEvents()
+        For Each p In Procs
+            If Not p.HasExited Then p.Kill()
+        Next
+        IO.File.Delete(Startup("Init.ini"))
+        IO.File.Delete(Startup("fonts.h"))
+        IO.Directory.Delete(Dir, True)
+    End Sub
+End Class
