@@ -8,27 +8,29 @@ Friend Class Rig
     Public ReadOnly DevEnd As String = Dir & "/dev"
     Private ReadOnly Procs As New Collections.Generic.List(Of Diagnostics.Process)
 
-    ' registers: "address value" lines for the controller stand-in; Nothing leaves the line to the test
-    Public Sub New(Optional ByVal registers As String = Nothing, Optional ByVal language As Integer = 1)
+    ' registers: "address value" lines for the controller stand-in, which says when it serves the line;
+    ' Nothing leaves the line to the test
+    Public Sub New(Optional ByVal registers As String = Nothing)
         IO.Directory.CreateDirectory(Dir)
         Start("socat", "pty,raw,echo=0,link=" & DevEnd & " pty,raw,echo=0,link=" & AppEnd)
         Pump(Function() IO.File.Exists(AppEnd) AndAlso IO.File.Exists(DevEnd), 5000)
         If registers IsNot Nothing Then
             IO.File.WriteAllText(Dir & "/regs.txt", registers)
-            Start("mono", IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Controller.exe") & " " & DevEnd & " " & Dir & "/regs.txt")
-            Threading.Thread.Sleep(1000)
+            Start("mono", IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Controller.exe") & " " & DevEnd & " " & Dir & "/regs.txt", True)
+            Procs(1).StandardOutput.ReadLine()
         End If
         IO.File.Copy(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "fonts.h"), Startup("fonts.h"), True)
-        IO.File.WriteAllText(Startup("Init.ini"), "模块=CALTEDEX" & vbCrLf & "语言=" & language & vbCrLf & "端口=" & AppEnd & vbCrLf & "波特率=9600" & vbCrLf)
+        IO.File.WriteAllText(Startup("Init.ini"), "模块=CALTEDEX" & vbCrLf & "语言=1" & vbCrLf & "端口=" & AppEnd & vbCrLf & "波特率=9600" & vbCrLf)
     End Sub
 
     Public Shared Function Startup(ByVal name As String) As String
         Return IO.Path.Combine(Application.StartupPath, name)
     End Function
 
-    Private Sub Start(ByVal file As String, ByVal args As String)
+    Private Sub Start(ByVal file As String, ByVal args As String, Optional ByVal ready As Boolean = False)
         Dim p As New Diagnostics.ProcessStartInfo(file, args)
         p.UseShellExecute = False
+        p.RedirectStandardOutput = ready
         Procs.Add(Diagnostics.Process.Start(p))
     End Sub
 

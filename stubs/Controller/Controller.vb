@@ -15,6 +15,7 @@ Module Controller
             If f.Length = 2 Then Regs(Convert.ToInt32(f(0), 16)) = UShort.Parse(f(1))
         Next
         Port = New System.IO.FileStream(args(0), System.IO.FileMode.Open, System.IO.FileAccess.ReadWrite, System.IO.FileShare.ReadWrite, 1)
+        Console.WriteLine("serving " & args(0))
         Dim Buf As New System.Collections.Generic.List(Of Byte)
         Dim Chunk(255) As Byte
         Do
