@@ -82,11 +82,14 @@ Public Class MainTests
             Open(main, 0)
             Dim page = My.Forms.Frm_Bat
             Dim home As Point = page.GroupBox3.Location
+            Assert.Equal("Battery", page.GroupBox3.Text)
             page.GroupBox3.Location = New Point(home.X + 50, home.Y + 50)
             main.ToolStripButton2.PerformClick()
             Assert.Equal("zh-CN", Threading.Thread.CurrentThread.CurrentUICulture.Name)
-            Assert.Equal(New String() {"0", "电池设置"}, New String() {InitValue(1), main.TreeView1.Nodes(0).Text})
+            Assert.Equal(New String() {"0", "电池设置", "电池"}, New String() {InitValue(1), main.TreeView1.Nodes(0).Text, page.GroupBox3.Text})
             Assert.Equal(home, page.GroupBox3.Location)
+            main.ToolStripButton2.PerformClick()
+            Assert.Equal(New String() {"1", "Battery", "Battery"}, New String() {InitValue(1), main.TreeView1.Nodes(0).Text, page.GroupBox3.Text})
         End Using
     End Sub
 End Class

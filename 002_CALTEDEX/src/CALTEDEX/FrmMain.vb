@@ -3,6 +3,7 @@ Public Class FrmMain
 
     Private Sub FrmMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ReadInitValue()
+        changeLanguage(IIf(InitValue(1) = 0, "zh-CN", "en"), Me)
         ReadWords()
         ModAddr = 1
         ReDim InitConfig(TALDAVEX6000_PYMAX - 1)
