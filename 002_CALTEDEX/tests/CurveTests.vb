@@ -9,12 +9,13 @@ Public Class CurveTests
         Return v
     End Function
 
-    ' Opens the editor from the sensor page for a pressure sensor and the given curve entry.
-    Private Shared Function Edit(ByVal entry As Integer) As Frm_curve
+    ' Opens the editor from the sensor page for the given sensor kind (1 pressure, 2 temperature)
+    ' and curve entry.
+    Private Shared Function Edit(ByVal entry As Integer, Optional ByVal kind As Integer = 1) As Frm_curve
         Rig.Main()
         Dim sensor = My.Forms.Frm_Sensor1
         sensor.Show()
-        sensor.ComboBox2.SelectedIndex = 1
+        sensor.ComboBox2.SelectedIndex = kind
         sensor.ComboBox1.SelectedIndex = entry
         sensor.Button1.PerformClick()
         Return My.Forms.Frm_curve
@@ -43,6 +44,13 @@ Public Class CurveTests
             Assert.Equal("Psi", curve.AxTChart1.Tools(1).asAnnotation.Text)
             curve.Button1.PerformClick()
             Assert.Equal(New UInt16() {100, 400}, New UInt16() {IndataConfig(59 + 27 + 1), IndataConfig(59 + 27 + 3)})
+            ' A temperature curve shown in °F goes back as °C: 68 °F is 20 °C.
+            curve = Edit(0, 2)
+            curve.Button3.PerformClick()
+            Assert.Equal(ChrW(176) & "F", curve.AxTChart1.Tools(1).asAnnotation.Text)
+            Assert.Equal(CDec(68), Boxes(curve, 17)(1))
+            curve.Button1.PerformClick()
+            Assert.Equal(New UInt16() {0, 20, 140}, New UInt16() {IndataConfig(59 + 27), IndataConfig(59 + 27 + 1), IndataConfig(59 + 27 + 7)})
         End Using
     End Sub
 

@@ -31,40 +31,19 @@ Public Class LinkTests
         Assert.Equal(New Byte() {&HC5, &HCD}, New Byte() {CRCL, CRCH})
     End Sub
 
-    ' The test answers on the line itself: each request gets a reply of the right length whose
-    ' CRC is wrong, or no reply at all.
-    Private Shared Function Answer(ByVal r As Rig, ByVal badCrc As Boolean, ByRef requests As Integer) As Boolean
-        Dim count As Integer
-        Dim line As New IO.FileStream(r.DevEnd, IO.FileMode.Open, IO.FileAccess.ReadWrite, IO.FileShare.ReadWrite, 1)
-        Dim t As New Threading.Thread(Sub()
-                                          Dim req(7) As Byte
-                                          Try
-                                              Do
-                                                  Dim n As Integer = 0
-                                                  While n < 8
-                                                      n += line.Read(req, n, 8 - n)
-                                                  End While
-                                                  Threading.Interlocked.Increment(count)
-                                                  If badCrc Then line.Write(New Byte() {1, 3, 2, 0, 9, 0, 0}, 0, 7)
-                                              Loop
-                                          Catch
-                                          End Try
-                                      End Sub)
-        t.IsBackground = True
-        t.Start()
+    ' The test answers on the line itself (Rig.Serve) and reads the given number of words at 0.
+    Private Shared Function Answer(ByVal r As Rig, ByVal reply As Func(Of Byte(), Byte()), ByVal words As UInt16) As Boolean
+        r.Serve(reply)
         Connect(r.AppEnd)
-        Dim ok As Boolean = ReadWriteData(1, 3, &H0, 1)
-        requests = count
-        line.Close()
-        Return ok
+        Return ReadWriteData(1, 3, &H0, words)
     End Function
 
     <Fact>
     Public Sub BadCrcIsTriedThreeTimesThenDataError()
         Using r As New Rig()
-            Dim requests As Integer
-            Assert.False(Answer(r, True, requests))
-            Assert.Equal(3, requests)
+            ' Each request gets a reply of the right length whose CRC is wrong.
+            Assert.False(Answer(r, Function(q) New Byte() {1, 3, 2, 0, 9, 0, 0}, 1))
+            Assert.Equal(3, r.Requests)
             Assert.True(ComData_Err)
         End Using
     End Sub
@@ -72,10 +51,20 @@ Public Class LinkTests
     <Fact>
     Public Sub SilentLineTimesOutAfterOneSecond()
         Using r As New Rig()
-            Dim requests As Integer
             Dim sw = Diagnostics.Stopwatch.StartNew()
-            Assert.False(Answer(r, False, requests))
+            Assert.False(Answer(r, Function(q) Nothing, 1))
             Assert.InRange(sw.ElapsedMilliseconds, 950, 2900)
+            Assert.True(ComData_Err)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub FrameThatFailsItsTriesFailsTheWholeRead()
+        Using r As New Rig()
+            ' 121 words: the first frame (words 0..119) gets bad CRCs, the second (word 120) a good reply.
+            Dim good() As Byte = Rig.Reply(New UInt16() {9})
+            Assert.False(Answer(r, Function(q) If(q(3) = 0, New Byte(244) {}, good), 121))
+            Assert.Equal(3, r.Requests)
             Assert.True(ComData_Err)
         End Using
     End Sub

@@ -47,6 +47,23 @@ Public Class MainTests
     End Sub
 
     <Fact>
+    Public Sub ReadThatFailsALaterBlockCopiesNothing()
+        Using r As New Rig()
+            ' The block at &H1000 reads well (word 1 = 9); every other request gets a reply of the
+            ' right length whose CRC is wrong.
+            Dim first() As UInt16 = New UInt16(13) {}
+            first(1) = 9
+            Dim good() As Byte = Rig.Reply(first)
+            r.Serve(Function(q) If(q(2) = &H10 And q(3) = 0, good, New Byte(q(5) * 2 + 4) {}))
+            Dim main = Rig.Main()
+            main.ToolStripButton1.PerformClick()
+            Assert.True(Rig.Pump(Function() Not ComCmd.RConfig, 30000))
+            Assert.Equal(9, CInt(InData(1)))
+            Assert.Equal(New UInt16() {0, 0, 0}, New UInt16() {InitConfig(1), IndataConfig(1), ModConfig(1)})
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub RealTimePageShowsPolledValuesAndDashesOnLinkError()
         Using r As New Rig("0x0047 245" & vbLf & "0x0049 1500" & vbLf & "0x004B 32" & vbLf & "0x004C 560" & vbLf & "0x004D 12" & vbLf &
                            "0x004F 24" & vbLf & "0x0050 6" & vbLf & "0x0051 15" & vbLf & "0x00B1 257")

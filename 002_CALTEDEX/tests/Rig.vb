@@ -34,6 +34,51 @@ Friend Class Rig
         Procs.Add(Diagnostics.Process.Start(p))
     End Sub
 
+    ' Answers on the line itself in place of the controller stand-in (a Rig made without registers):
+    ' reply gives the answer to each 8-byte request, Nothing for none. Requests counts them.
+    Public Requests As Integer
+    Private Line As IO.FileStream
+    Public Sub Serve(ByVal reply As Func(Of Byte(), Byte()))
+        Line = New IO.FileStream(DevEnd, IO.FileMode.Open, IO.FileAccess.ReadWrite, IO.FileShare.ReadWrite, 1)
+        Dim t As New Threading.Thread(Sub()
+                                          Dim req(7) As Byte
+                                          Try
+                                              Do
+                                                  Dim n As Integer = 0
+                                                  While n < 8
+                                                      n += Line.Read(req, n, 8 - n)
+                                                  End While
+                                                  Threading.Interlocked.Increment(Requests)
+                                                  Dim rep() As Byte = reply(req)
+                                                  If rep IsNot Nothing Then Line.Write(rep, 0, rep.Length)
+                                              Loop
+                                          Catch
+                                          End Try
+                                      End Sub)
+        t.IsBackground = True
+        t.Start()
+    End Sub
+
+    ' A good function 3 reply from address 1 with the given words, its CRC made by Common.Calc_CRC.
+    Public Shared Function Reply(ByVal words() As UInt16) As Byte()
+        Dim rep(words.Length * 2 + 4) As Byte
+        rep(0) = 1
+        rep(1) = 3
+        rep(2) = words.Length * 2
+        For i As Integer = 0 To words.Length - 1
+            rep(3 + i * 2) = words(i) >> 8
+            rep(4 + i * 2) = words(i) And 255
+        Next
+        CRCH = 255
+        CRCL = 255
+        For i As Integer = 0 To rep.Length - 3
+            Calc_CRC(rep(i))
+        Next
+        rep(rep.Length - 2) = CRCL
+        rep(rep.Length - 1) = CRCH
+        Return rep
+    End Function
+
     ' Stops the controller stand-in (the link goes silent).
     Public Sub StopController()
         Procs(1).Kill()
@@ -72,6 +117,7 @@ Friend Class Rig
             f.Dispose()
         Next
         Application.DoEvents()
+        If Line IsNot Nothing Then Line.Close()
         For Each p In Procs
             If Not p.HasExited Then p.Kill()
         Next

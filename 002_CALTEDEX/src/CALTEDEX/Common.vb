@@ -83,29 +83,41 @@ Err_Pro:
             If RealTimeData(26) >= &H1C Then
                 If ReadWriteData(ModAddr, 3, &H1100S, 45) = True Then
                     If ComCmd.WConfig = False Then FrmMain.ToolStripProgressBar1.Value = 18
+                Else
+                    Exit Function
                 End If
             Else
                 If ReadWriteData(ModAddr, 3, &H1100S, 43) = True Then
                     If ComCmd.WConfig = False Then FrmMain.ToolStripProgressBar1.Value = 18
+                Else
+                    Exit Function
                 End If
             End If
             If ReadWriteData(ModAddr, 3, &H1200S, 10) = True Then
                 If ComCmd.WConfig = False Then FrmMain.ToolStripProgressBar1.Value = 24
+            Else
+                Exit Function
             End If
             If ReadWriteData(ModAddr, 3, &H1300S, 210) = True Then
                 If ComCmd.WConfig = False Then FrmMain.ToolStripProgressBar1.Value = 28
+            Else
+                Exit Function
             End If
             If ContorlSoftVer = 0 Then
                 If ReadWriteData(ModAddr, 3, &H1700S, 36) = True Then
                     If ComCmd.WConfig = False Then
                         FrmMain.ToolStripProgressBar1.Value = 36
                     End If
+                Else
+                    Exit Function
                 End If
             Else
                 If ReadWriteData(ModAddr, 3, &H1700S, 60) = True Then
                     If ComCmd.WConfig = False Then
                         FrmMain.ToolStripProgressBar1.Value = 36
                     End If
+                Else
+                    Exit Function
                 End If
             End If
 
@@ -113,17 +125,23 @@ Err_Pro:
                 If ComCmd.WConfig = False Then
                     FrmMain.ToolStripProgressBar1.Value = 42
                 End If
+            Else
+                Exit Function
             End If
 
             If ReadWriteData(ModAddr, 3, &H3000S, 96) = True Then
                 If ComCmd.WConfig = False Then
                     FrmMain.ToolStripProgressBar1.Value = 66
                 End If
+            Else
+                Exit Function
             End If
             If ReadWriteData(ModAddr, 3, &H2000S, 96) = True Then
                 If ComCmd.WConfig = False Then
                     FrmMain.ToolStripProgressBar1.Value = 82
                 End If
+            Else
+                Exit Function
             End If
 
             If ContorlSoftVer = 0 Then
@@ -131,17 +149,23 @@ Err_Pro:
                     If ComCmd.WConfig = False Then
                         FrmMain.ToolStripProgressBar1.Value = 100
                     End If
+                Else
+                    Exit Function
                 End If
             Else
                 If ReadWriteData(ModAddr, 3, &H8000, 210) = True Then
                     If ComCmd.WConfig = False Then
                         FrmMain.ToolStripProgressBar1.Value = 100
                     End If
+                Else
+                    Exit Function
                 End If
                 If ReadWriteData(ModAddr, 3, &H9000, 210) = True Then
                     If ComCmd.WConfig = False Then
                         FrmMain.ToolStripProgressBar1.Value = 100
                     End If
+                Else
+                    Exit Function
                 End If
 
             End If
@@ -307,6 +331,7 @@ loop1:
                     Retry_Num -= 1
                     GoTo loop1
                 End If
+                Exit Do
             End If
             If Not (DataLeng > MaxLeng And FunNum <> 1 And FunNum <> 5 And FunNum <> 6) Then Exit Do
             Offset += MaxLeng

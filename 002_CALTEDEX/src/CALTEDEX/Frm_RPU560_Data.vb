@@ -13,6 +13,7 @@ Public Class Frm_RPU560_Data
             Label2.Text = "- - -"
             Label4.Text = "- - -"
 
+            PictureBox1.Image = My.Resources.开关_断
             PictureBox2.Image = My.Resources.开关_断
             PictureBox3.Image = My.Resources.开关_断
             PictureBox4.Image = My.Resources.开关_断
@@ -25,6 +26,7 @@ Public Class Frm_RPU560_Data
             PictureBox15.Image = My.Resources.LED_Ulight_G
             PictureBox16.Image = My.Resources.LED_Ulight_G
             PictureBox17.Image = My.Resources.LED_Ulight_G
+            PictureBox18.Image = My.Resources.LED_Ulight_G
             Label13.Text = "- - -"
             Label15.Text = "- - -"
             Label14.Text = "- - -"

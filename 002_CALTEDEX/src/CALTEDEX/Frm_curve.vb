@@ -435,7 +435,12 @@ Public Class Frm_curve
         ElseIf Curve_Type = 2 Then
             For i As Byte = 0 To 7
                 IndataConfig(Sensor_Addr + 19 + i) = AxTChart1.Series(0).ValueLists(0).Value(i)
-                IndataConfig(Sensor_Addr + 27 + i) = Cuint16(AxTChart1.Series(0).PointValue(i))
+                ' Stored temperature is in °C, so a curve shown in °F goes back with (F - 32) / 1.8.
+                If Me.AxTChart1.Tools.Item(1).asAnnotation.Text = ChrW(176) + "F" Then
+                    IndataConfig(Sensor_Addr + 27 + i) = Cuint16((AxTChart1.Series(0).PointValue(i) - 32) / 1.8)
+                Else
+                    IndataConfig(Sensor_Addr + 27 + i) = Cuint16(AxTChart1.Series(0).PointValue(i))
+                End If
             Next i
         ElseIf Curve_Type = 3 Then
 
