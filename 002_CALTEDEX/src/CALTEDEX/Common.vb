@@ -231,7 +231,7 @@ loop1:
             ReDim InputBuf(7)
             InputBuf(0) = Addr
             InputBuf(1) = FunNum
-            InputBuf(2) = CUShort(StartAddr + Offset) >> 8
+            InputBuf(2) = (StartAddr + Offset) >> 8
             InputBuf(3) = (StartAddr + Offset) And 255
             InputBuf(4) = ComLeng >> 8
             InputBuf(5) = ComLeng And 255
@@ -289,28 +289,28 @@ loop1:
             CRCValue = 0
             If InputBuf(ByteNum - 2) = CRCL And InputBuf(ByteNum - 1) = CRCH Then
                 If ComCmd.RConfig Or ComCmd.RModeConfig Then
-                    ReDim Preserve InData(1022)
+                    ReDim Preserve InData(TALDAVEX6000_PYMAX - 1)
                     Select Case StartAddr
                         Case &H1000S
                             CRCValue = 0
                         Case &H1100S
-                            CRCValue = 14
+                            CRCValue = TALDAVEX6000_PY1
                         Case &H1300S
-                            CRCValue = 59
+                            CRCValue = TALDAVEX6000_PY2
                         Case &H1700S
-                            CRCValue = 269
+                            CRCValue = TALDAVEX6000_PY3
                         Case &H1800S
-                            CRCValue = 329
+                            CRCValue = TALDAVEX6000_PY4
                         Case &H1200S
-                            CRCValue = 401
+                            CRCValue = TALDAVEX6000_PY5
                         Case &H3000S
-                            CRCValue = 411
+                            CRCValue = TALDAVEX6000_PY6
                         Case &H2000S
-                            CRCValue = 507
+                            CRCValue = TALDAVEX6000_PY7
                         Case &H8000
-                            CRCValue = 603
+                            CRCValue = TALDAVEX6000_PYStrStart
                         Case &H9000
-                            CRCValue = 813
+                            CRCValue = TALDAVEX6000_PYStrStart_US
                         Case &H8078
                             CRCValue = 627
                         Case Else

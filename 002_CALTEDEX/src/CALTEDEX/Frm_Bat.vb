@@ -4,7 +4,7 @@ Public Class Frm_Bat
     ''' <summary>
     ''' This is the base index for this page's entries, 36 to 46.
     ''' </summary>
-    Private Start_Add As Integer = 14
+    Private Start_Add As Integer = TALDAVEX6000_PY1
 
     ''' <summary>
     ''' ReadWriteFlag 1 reloads the fields and 2 saves them. It is then reset to 0, so later enable

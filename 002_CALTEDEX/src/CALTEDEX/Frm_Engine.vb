@@ -1,7 +1,7 @@
 Namespace CALTEDEX
 Public Class Frm_Engine
     Dim sucessIndex As Integer
-    Dim Start_Add As Integer = 14
+    Dim Start_Add As Integer = TALDAVEX6000_PY1
 
     Private Sub Frm_Engine_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.EnabledChanged
         If ReadWriteFlag = 1 Then '读取数据

@@ -34,7 +34,7 @@ Public Class Frm_curve
         ' its previous value.
         If Define.Sensor_Frm_Num < 20 Then
             Define.Sensor_Addr1 = Define.Sensor_Frm_Num - 1
-            Define.Sensor_Addr = 59 + 35 * Define.Sensor_Addr1
+            Define.Sensor_Addr = TALDAVEX6000_PY2 + 35 * Define.Sensor_Addr1
 
         End If
         ' The OK button is hidden when ComboBox2 is at index 0, or at index 1 with ComboBox1 at
