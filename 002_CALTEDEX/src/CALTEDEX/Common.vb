@@ -477,7 +477,6 @@ Err_pro:
     End Function
 
     Public Function AlarmLogName(ByVal num As Byte, ByVal Num1 As Byte) As String
-        Dim temp As String = ""
         Select Case num
             Case 1
                 Return GetActionName(Num1 + 16)
@@ -558,10 +557,8 @@ Err_pro:
         Dim s1 As String
         Dim FileVal As Short
         Dim str As String = ""
-        Dim i As Short = 0
         Dim j As Byte = 0
 
-        Dim StrTemp(12) As String
         Dim bCommentBlock As Boolean
 
         Try
@@ -747,7 +744,6 @@ Err_pro:
     Public Sub SaveConfig()
         Dim ip As Byte
         Dim FileVal As Integer
-        Dim str As String = ""
         Dim s1 As String
         s1 = Application.StartupPath & "\Init.ini"
 
@@ -790,7 +786,6 @@ Err_pro:
         Dim DataWord As UInt16 = 0
 
         Dim temp As String = ""
-        j = 0
         Do
             Select Case Config_flag
                 Case 0
