@@ -1048,26 +1048,26 @@ Err_pro:
     End Function
 
     Function Get_Sensor_String(ByVal Config_Sensor_Num As UInt16, ByVal Data_Num As UInt16, Optional ByVal Dis_str As Boolean = True) As String
-        Dim TempSrring As String
+        Dim TempString As String
         Try
-            TempSrring = Config_string_define_dis(Data_Num)
-            If Asc(TempSrring) <> 0 And Dis_str = True Then
+            TempString = Config_string_define_dis(Data_Num)
+            If Asc(TempString) <> 0 And Dis_str = True Then
 
             Else
                 If InitValue(1) = 0 Then
-                    TempSrring = "传感器" & CStr(Config_Sensor_Num)
+                    TempString = "传感器" & CStr(Config_Sensor_Num)
                 Else
-                    TempSrring = "Sensor " & CStr(Config_Sensor_Num)
+                    TempString = "Sensor " & CStr(Config_Sensor_Num)
                 End If
             End If
         Catch ex As Exception
             If InitValue(1) = 0 Then
-                TempSrring = "传感器" & CStr(Config_Sensor_Num)
+                TempString = "传感器" & CStr(Config_Sensor_Num)
             Else
-                TempSrring = "Sensor " & CStr(Config_Sensor_Num)
+                TempString = "Sensor " & CStr(Config_Sensor_Num)
             End If
         End Try
-        Return TempSrring
+        Return TempString
     End Function
 
 

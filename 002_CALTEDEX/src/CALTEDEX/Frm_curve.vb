@@ -2,7 +2,7 @@ Imports TeeChart
 Namespace CALTEDEX
 Public Class Frm_curve
     ''' <summary>
-    ''' Default curve tables, rebuilt on every load by Initial_Caure. Row 0 holds the X values and
+    ''' Default curve tables, rebuilt on every load by Initial_Curve. Row 0 holds the X values and
     ''' row 1 the Y values. The column is Curve_CommBox.SelectedIndex, 0 to 15.
     ''' </summary>
     Public Edit_OilIn_Curve(,) As String
@@ -79,9 +79,9 @@ Public Class Frm_curve
             Next
         End If
 
-        ' Initial_Caure must run first, because it sizes DisCurve.Points to 8 entries and fills
+        ' Initial_Curve must run first, because it sizes DisCurve.Points to 8 entries and fills
         ' them for Refurbish_display.
-        Initial_Caure()
+        Initial_Curve()
         CurrentPoint = -1
         Refurbish_display()
         ' Set last, so the ValueChanged handlers ignore the box values written during loading.
@@ -185,7 +185,7 @@ Public Class Frm_curve
         CurrentPoint = -1
         Me.AxTChart1.Repaint()
     End Sub
-    Private Sub Initial_Caure()
+    Private Sub Initial_Curve()
         Dim i As Byte
         Dim k As Boolean
         '气体温度
@@ -662,10 +662,8 @@ Public Class Frm_curve
             ' where it is.
             If k < 7 Then
 
-                XNums(k + 1). _
-                Focus()
-                XNums(k + 1). _
-                    Select(0, Len(XNums(k + 1).Value))
+                XNums(k + 1).Focus()
+                XNums(k + 1).Select(0, Len(XNums(k + 1).Value))
 
             End If
         End If
